@@ -1,0 +1,5 @@
+Namespace BasePages
+    Public Class AdminPage
+        Inherits System.Web.UI.Page
+    End Class
+End Namespace
