@@ -5,8 +5,8 @@ Imports Xunit
 
 ' Through the running site and sample directory: their addresses are the settings SITE_URL and DIRECTORY, this machine by default.
 Public Class SecurityGroupMembershipPageTests
-    Private Shared ReadOnly Site As String = If(Environment.GetEnvironmentVariable("SITE_URL"), "http://127.0.0.1:8080")
-    Private Shared ReadOnly Directory As String = If(Environment.GetEnvironmentVariable("DIRECTORY"), "127.0.0.1:3890")
+    Friend Shared ReadOnly Site As String = If(Environment.GetEnvironmentVariable("SITE_URL"), "http://127.0.0.1:8080")
+    Friend Shared ReadOnly Directory As String = If(Environment.GetEnvironmentVariable("DIRECTORY"), "127.0.0.1:3890")
 
     Private Shared Function GetPage(securityGroupName As String) As (Status As HttpStatusCode, Body As String)
         Dim query = "MemberType=Security%20Group&FQDN=corp.example.com&DomainControllerFQDN=" & Directory &
